@@ -1,0 +1,2 @@
+Partial Public Class Experiences_By_Tag
+End Class

@@ -1,0 +1,2 @@
+Partial Public Class Experiences_Tag
+End Class
