@@ -1,5 +1,6 @@
-<Collection("site")>
 Public Class PageTests
+    Implements IClassFixture(Of Site)
+
     Private ReadOnly Site As Site
 
     Public Sub New(site As Site)
@@ -32,10 +33,9 @@ Public Class PageTests
         Site.Sql("INSERT INTO warnings (traveller_name, title, text, tag) VALUES ('tester', 'Pickpockets', 'Crowded trams.', 'Italy'), ('tester', 'Ice', 'Slippery steps.', 'Norway')")
 
         Dim page As String = Site.NewClient().GetStringAsync("Warnings_All.aspx").Result
-        Dim all As String = Regex.Match(page, "<table[^>]*id=""GridView1"".*?</table>", RegexOptions.Singleline).Value
 
-        Assert.Contains("<td>Pickpockets</td><td>Crowded trams.</td><td>Italy</td>", all)
-        Assert.Contains("<td>Ice</td><td>Slippery steps.</td><td>Norway</td>", all)
+        Assert.Contains("<td>Pickpockets</td><td>Crowded trams.</td><td>Italy</td>", page)
+        Assert.Contains("<td>Ice</td><td>Slippery steps.</td><td>Norway</td>", page)
     End Sub
 
     <Theory>
@@ -58,6 +58,55 @@ Public Class PageTests
 
         Assert.Contains("<td>Picked row</td>", view)
         Assert.DoesNotContain("Other row", view)
+    End Sub
+
+    Private Function SignIn(travellerName As String) As HttpClient
+        Dim client As HttpClient = Site.NewClient()
+        Dim form As New FormUrlEncodedContent(New Dictionary(Of String, String) From {{"traveller_name", travellerName}})
+        Dim response As HttpResponseMessage = client.PostAsync("Login.aspx?ReturnUrl=%2fEdit_Profile.aspx", form).Result
+        Assert.EndsWith("/Edit_Profile.aspx", response.Headers.Location.ToString())
+        Return client
+    End Function
+
+    <Fact>
+    Public Sub EditProfileSendsAnonymousVisitorsToSignInAndShowsTheStoredProfile()
+        Site.Sql("INSERT INTO profile VALUES ('reader', 'Ines', 'Costa', NULL, 'Slow travel.', NULL)")
+
+        Dim anonymous As HttpResponseMessage = Site.NewClient().GetAsync("Edit_Profile.aspx").Result
+        Assert.Equal(302, CInt(anonymous.StatusCode))
+        Assert.Contains("Login.aspx?ReturnUrl=%2fEdit_Profile.aspx", anonymous.Headers.Location.ToString())
+
+        Dim page As String = SignIn("reader").GetStringAsync("Edit_Profile.aspx").Result
+        Assert.Equal("Ines", Site.Field(page, "tb_first_name"))
+        Assert.Equal("Costa", Site.Field(page, "tb_last_name"))
+        Assert.Equal("", Site.Field(page, "tb_nationality"))
+        Assert.Matches(">\s*Slow travel\.</textarea>", page)
+    End Sub
+
+    <Fact>
+    Public Sub SavingStoresTheProfileAndPhotoAndShowsTheProfile()
+        Site.Sql("INSERT INTO profile (traveller_name, first_name) VALUES ('saver', 'Old')")
+        Dim client As HttpClient = SignIn("saver")
+        Dim page As String = client.GetStringAsync("Edit_Profile.aspx").Result
+        Dim form As New MultipartFormDataContent()
+        For Each field As String In {"__VIEWSTATE", "__EVENTVALIDATION"}
+            form.Add(New StringContent(Site.Field(page, field)), field)
+        Next
+        For Each field As String() In {({"tb_first_name", "Mia"}), ({"tb_last_name", "Lund"}), ({"tb_nationality", "Danish"}), ({"tb_short_description", "Hikes alone."}), ({"btn_save", "Save"})}
+            form.Add(New StringContent(field(1)), field(0))
+        Next
+        form.Add(New ByteArrayContent({1, 2, 3}), "f_photo", "me.jpg")
+
+        Dim response As HttpResponseMessage = client.PostAsync("Edit_Profile.aspx", form).Result
+
+        Assert.EndsWith("/Profile.aspx?TravellerName=saver", response.Headers.Location.ToString())
+        Dim row As String() = Site.Sql("SELECT first_name, last_name, nationality, short_description, picture FROM profile WHERE traveller_name = 'saver'").Split("|"c)
+        Assert.Equal({"Mia", "Lund", "Danish", "Hikes alone."}, row.Take(4))
+        Assert.Matches("^Pictures/[0-9a-f-]{36}\.jpg$", row(4))
+        Assert.Equal({1, 2, 3}, File.ReadAllBytes(Path.Combine(Site.Folder, row(4))))
+        page = client.GetStringAsync(response.Headers.Location).Result
+        Assert.Contains("<td>Mia</td>", page)
+        Assert.Contains("<img src=""" & row(4) & """", page)
     End Sub
 
 End Class

@@ -1,17 +1,15 @@
 ''' <summary>
-''' The site started by the repo's start script on ports of its own, serving a copy of src/ with
-''' a database and pictures of its own, for one run of the tests.
+''' The site, started by the repo's start script on ports of its own and serving a copy of src/
+''' with a database and pictures of its own, for one run of the tests.
 ''' </summary>
 Public Class Site
     Implements IDisposable
 
-    Public Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../.."))
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "travelling-alone-tests")
-    Public ReadOnly Url As String = "http://127.0.0.1:18080/"
     Private ReadOnly Server As Process
 
     Public Sub New()
-        Dim start As New ProcessStartInfo("bash", Path.Combine(Root, "start.sh"))
+        Dim start As New ProcessStartInfo("bash", Path.Combine(AppContext.BaseDirectory, "../../../../start.sh"))
         start.Environment("PORT") = "18080"
         start.Environment("FASTCGI_PORT") = "19000"
         start.Environment("SITE") = Folder
@@ -20,7 +18,7 @@ Public Class Site
         Do
             Threading.Thread.Sleep(1000)
             Try
-                If NewClient().GetAsync(Url & "Experiences_All.aspx").Result.IsSuccessStatusCode Then Return
+                If NewClient().GetAsync("Experiences_All.aspx").Result.IsSuccessStatusCode Then Return
             Catch ex As AggregateException
             End Try
         Loop While Date.Now < deadline AndAlso Not Server.HasExited
@@ -29,21 +27,18 @@ Public Class Site
 
     ''' <summary>A browser of its own: cookies kept, redirects not followed.</summary>
     Public Function NewClient() As HttpClient
-        Return New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False}) With {.BaseAddress = New Uri(Url)}
+        Return New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False}) With {.BaseAddress = New Uri("http://127.0.0.1:18080/")}
     End Function
 
     ''' <summary>Runs SQL on the site's database and returns what sqlite3 prints.</summary>
     Public Function Sql(text As String) As String
-        Dim start As New ProcessStartInfo("sqlite3", {Path.Combine(Folder, "App_Data/TravellingAlone.db"), text}) With {.RedirectStandardOutput = True}
-        Using sqlite As Process = Process.Start(start)
-            Dim output As String = sqlite.StandardOutput.ReadToEnd()
-            sqlite.WaitForExit()
-            Return output.Trim()
+        Using sqlite As Process = Process.Start(New ProcessStartInfo("sqlite3", {Folder & "/App_Data/TravellingAlone.db", text}) With {.RedirectStandardOutput = True})
+            Return sqlite.StandardOutput.ReadToEnd().Trim()
         End Using
     End Function
 
     Public Shared Function Field(page As String, name As String) As String
-        Return Net.WebUtility.HtmlDecode(Regex.Match(page, "name=""" & name & """[^>]*value=""([^""]*)""").Groups(1).Value)
+        Return Net.WebUtility.HtmlDecode(Regex.Match(page, "<input(?=[^>]*name=""" & name & """)[^>]*value=""([^""]*)""").Groups(1).Value)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -51,9 +46,4 @@ Public Class Site
         Server.WaitForExit()
     End Sub
 
-End Class
-
-<CollectionDefinition("site")>
-Public Class SiteCollection
-    Implements ICollectionFixture(Of Site)
 End Class
