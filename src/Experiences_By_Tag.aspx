@@ -4,10 +4,6 @@
 <head><title>Experiences by tag</title></head>
 <body>
     <h1>Experiences by tag</h1>
-    <ul>
-        <li><a href="Warnings_All.aspx">Pick a tag</a></li>
-        <li><a href="Experiences_Tag.aspx">About tags</a></li>
-        <li><a href="Experiences.aspx">Experiences</a></li>
-    </ul>
+    <p><a href="Warnings_All.aspx">Pick a tag</a> | <a href="Experiences.aspx">Experiences</a></p>
 </body>
 </html>

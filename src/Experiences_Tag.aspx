@@ -4,10 +4,6 @@
 <head><title>Tagged experiences</title></head>
 <body>
     <h1>Tagged experiences</h1>
-    <ul>
-        <li><a href="Warnings_All.aspx">Pick a tag</a></li>
-        <li><a href="Experiences_All.aspx">All experiences</a></li>
-        <li><a href="Experiences.aspx">Experiences</a></li>
-    </ul>
+    <p><a href="Warnings_All.aspx">Pick a tag</a> | <a href="Experiences.aspx">Experiences</a></p>
 </body>
 </html>

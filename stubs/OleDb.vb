@@ -6,8 +6,6 @@ Imports System.Data.Common
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
-        Implements IDisposable
-
         Friend ReadOnly Connection As DbConnection = DbProviderFactories.GetFactory("Mono.Data.Sqlite").CreateConnection()
 
         Public Sub New(connectionString As String)
@@ -22,14 +20,12 @@ Namespace Global.System.Data.OleDb
             Connection.Close()
         End Sub
 
-        Public Sub Dispose() Implements IDisposable.Dispose
+        Public Sub Dispose()
             Connection.Dispose()
         End Sub
     End Class
 
     Public Class OleDbCommand
-        Implements IDisposable
-
         Private ReadOnly Command As DbCommand
         Public ReadOnly Parameters As OleDbParameterCollection
 
@@ -39,10 +35,7 @@ Namespace Global.System.Data.OleDb
             Parameters = New OleDbParameterCollection(Command)
         End Sub
 
-        Public Property CommandType As CommandType
-            Get
-                Return Command.CommandType
-            End Get
+        Public WriteOnly Property CommandType As CommandType
             Set(value As CommandType)
                 Command.CommandType = value
             End Set
@@ -56,7 +49,7 @@ Namespace Global.System.Data.OleDb
             Return Command.ExecuteNonQuery()
         End Function
 
-        Public Sub Dispose() Implements IDisposable.Dispose
+        Public Sub Dispose()
             Command.Dispose()
         End Sub
     End Class
