@@ -50,6 +50,10 @@ Public Class Edit_Profile
             End If
         End If
 
+        dr.Close()
+        cmd.Dispose()
+        con.Close()
+        con.Dispose()
     End Sub
 
     Protected Sub btn_save_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_save.Click
@@ -65,7 +69,7 @@ Public Class Edit_Profile
         Dim cmdString As String
         Dim cmd As OleDbCommand
 
-        cmdString = "Update profile Set first_name = @f1, last_name = @f2, nationality = @f3, short_description = @f4, picture = @f5 Where traveller_name = @f6"
+        cmdString = "Update profile Set first_name = @f1, last_name = @f2, nationality = @f3, short_description = @f4, picture = COALESCE(@f5, picture) Where traveller_name = @f6"
         cmd = New OleDbCommand(cmdString, con)
 
         cmd.CommandType = CommandType.Text
@@ -76,7 +80,8 @@ Public Class Edit_Profile
         cmd.Parameters.AddWithValue("@f2", tb_last_name.Text)
         cmd.Parameters.AddWithValue("@f3", tb_nationality.Text)
         cmd.Parameters.AddWithValue("@f4", tb_short_description.Text)
-        cmd.Parameters.AddWithValue("@f5", "Pictures/" & str_x.ToString())
+        ' With no new file the stored picture stays.
+        cmd.Parameters.AddWithValue("@f5", If(f_photo.HasFile, "Pictures/" & str_x.ToString(), DBNull.Value))
         cmd.Parameters.AddWithValue("@f6", User.Identity.Name)
 
 

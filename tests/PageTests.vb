@@ -87,17 +87,22 @@ Public Class PageTests
     Public Sub SavingStoresTheProfileAndPhotoAndShowsTheProfile()
         Site.Sql("INSERT INTO profile (traveller_name, first_name) VALUES ('saver', 'Old')")
         Dim client As HttpClient = SignIn("saver")
-        Dim page As String = client.GetStringAsync("Edit_Profile.aspx").Result
-        Dim form As New MultipartFormDataContent()
-        For Each field As String In {"__VIEWSTATE", "__EVENTVALIDATION"}
-            form.Add(New StringContent(Site.Field(page, field)), field)
-        Next
-        For Each field As String() In {({"tb_first_name", "Mia"}), ({"tb_last_name", "Lund"}), ({"tb_nationality", "Danish"}), ({"tb_short_description", "Hikes alone."}), ({"btn_save", "Save"})}
-            form.Add(New StringContent(field(1)), field(0))
-        Next
-        form.Add(New ByteArrayContent({1, 2, 3}), "f_photo", "me.jpg")
+        Dim page As String = Nothing
+        Dim response As HttpResponseMessage = Nothing
+        ' The second save, with no new file, keeps the first one's photo.
+        For Each withPhoto As Boolean In {True, False}
+            page = client.GetStringAsync("Edit_Profile.aspx").Result
+            Dim form As New MultipartFormDataContent()
+            For Each field As String In {"__VIEWSTATE", "__EVENTVALIDATION"}
+                form.Add(New StringContent(Site.Field(page, field)), field)
+            Next
+            For Each field As String() In {({"tb_first_name", "Mia"}), ({"tb_last_name", "Lund"}), ({"tb_nationality", "Danish"}), ({"tb_short_description", "Hikes alone."}), ({"btn_save", "Save"})}
+                form.Add(New StringContent(field(1)), field(0))
+            Next
+            If withPhoto Then form.Add(New ByteArrayContent({1, 2, 3}), "f_photo", "me.jpg")
 
-        Dim response As HttpResponseMessage = client.PostAsync("Edit_Profile.aspx", form).Result
+            response = client.PostAsync("Edit_Profile.aspx", form).Result
+        Next
 
         Assert.EndsWith("/Profile.aspx?TravellerName=saver", response.Headers.Location.ToString())
         Dim row As String() = Site.Sql("SELECT first_name, last_name, nationality, short_description, picture FROM profile WHERE traveller_name = 'saver'").Split("|"c)
