@@ -57,13 +57,10 @@ Public Class Edit_Profile
     End Sub
 
     Protected Sub btn_save_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_save.Click
-        Dim x As System.Guid = Nothing
-        x = System.Guid.NewGuid()
-        ' A fresh GUID per save gives each stored file a unique name: 36 GUID characters plus
-        ' ".jpg".
-        Dim str_x As String = x.ToString() + ".jpg"
+        ' A fresh GUID per save gives each stored file a unique name.
+        Dim fileName As String = System.Guid.NewGuid().ToString() + ".jpg"
         If f_photo.HasFile Then
-            f_photo.SaveAs(Request.MapPath("Pictures") + "/" + str_x)
+            f_photo.SaveAs(Request.MapPath("Pictures") + "/" + fileName)
         End If
         Dim con As New OleDbConnection(ConfigurationManager.ConnectionStrings("TravellingAloneConnectionString").ConnectionString)
         Dim cmdString As String
@@ -81,7 +78,7 @@ Public Class Edit_Profile
         cmd.Parameters.AddWithValue("@f3", tb_nationality.Text)
         cmd.Parameters.AddWithValue("@f4", tb_short_description.Text)
         ' With no new file the stored picture stays.
-        cmd.Parameters.AddWithValue("@f5", If(f_photo.HasFile, "Pictures/" & str_x.ToString(), DBNull.Value))
+        cmd.Parameters.AddWithValue("@f5", If(f_photo.HasFile, "Pictures/" & fileName, DBNull.Value))
         cmd.Parameters.AddWithValue("@f6", User.Identity.Name)
 
 
